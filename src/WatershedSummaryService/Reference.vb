@@ -506,4 +506,13 @@ Namespace WatershedSummaryService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433")>  _
     Public Delegate Sub getOrganizationCharTypeCharacteristicSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationCharTypeCharacteristicSummaryCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433")>  _
+    Public Delegate Sub getOrganizationSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationSummaryCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433")>  _
+    Public Delegate Sub getOrganizationCharTypeSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationCharTypeSummaryCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433")>  _
+    Public Delegate Sub getWebServiceCatalogCompletedEventHandler(ByVal sender As Object, ByVal e As getWebServiceCatalogCompletedEventArgs)
 End Namespace
