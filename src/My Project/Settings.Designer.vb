@@ -23,5 +23,23 @@ Namespace My
                 Return CType(Me("BASINS_D4EMSTORETDataExtension_WatershedSummaryService_WatershedSummaryService"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8080/StationService")>  _
+        Public ReadOnly Property BASINS_D4EMSTORETDataExtension_StationService_StationService() As String
+            Get
+                Return CType(Me("BASINS_D4EMSTORETDataExtension_StationService_StationService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8080/StoretResultService")>  _
+        Public ReadOnly Property BASINS_D4EMSTORETDataExtension_StoretResultService_StoretResultService() As String
+            Get
+                Return CType(Me("BASINS_D4EMSTORETDataExtension_StoretResultService_StoretResultService"),String)
+            End Get
+        End Property
     End Class
 End Namespace
