@@ -22,7 +22,9 @@ Public Module Program
         listener.Start()
         Console.WriteLine("Stand-in services listening on " & listener.Prefixes.First())
         Do
-            Respond(listener.GetContext())
+            ' Each request on its own task, so a client that stops mid-request holds up no other.
+            Dim context As HttpListenerContext = listener.GetContext()
+            Task.Run(Sub() Respond(context))
         Loop
     End Sub
     
