@@ -25,7 +25,7 @@ Namespace StationService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-station-StationService/getStationCount", RequestNamespace:="urn:gov-epa-storet-station-StationService", ResponseNamespace:="urn:gov-epa-storet-station-StationService")>  _
         Public Function getStationCount(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getStationCount", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getStationCountAsync(ByVal HydrologicUnitCode As String)
@@ -40,7 +40,7 @@ Namespace StationService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-station-StationService/getStationInfo", RequestNamespace:="urn:gov-epa-storet-station-StationService", ResponseNamespace:="urn:gov-epa-storet-station-StationService")>  _
         Public Function getStationInfo(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getStationInfo", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getStationInfoAsync(ByVal HydrologicUnitCode As String)
@@ -55,7 +55,7 @@ Namespace StationService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-station-StationService/getStationsForMap", RequestNamespace:="urn:gov-epa-storet-station-StationService", ResponseNamespace:="urn:gov-epa-storet-station-StationService")>  _
         Public Function getStationsForMap(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getStationsForMap", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getStationsForMapAsync(ByVal HydrologicUnitCode As String)
@@ -97,7 +97,7 @@ Namespace StationService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -118,7 +118,7 @@ Namespace StationService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -139,7 +139,7 @@ Namespace StationService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class

@@ -25,7 +25,7 @@ Namespace StoretResultService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-result-StoretResultService/getActivityCount", RequestNamespace:="urn:gov-epa-storet-result-StoretResultService", ResponseNamespace:="urn:gov-epa-storet-result-StoretResultService")>  _
         Public Function getActivityCount(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getActivityCount", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getActivityCountAsync(ByVal HydrologicUnitCode As String)
@@ -40,7 +40,7 @@ Namespace StoretResultService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-result-StoretResultService/getResultCount", RequestNamespace:="urn:gov-epa-storet-result-StoretResultService", ResponseNamespace:="urn:gov-epa-storet-result-StoretResultService")>  _
         Public Function getResultCount(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getResultCount", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getResultCountAsync(ByVal HydrologicUnitCode As String)
@@ -55,7 +55,7 @@ Namespace StoretResultService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-result-StoretResultService/getResults", RequestNamespace:="urn:gov-epa-storet-result-StoretResultService", ResponseNamespace:="urn:gov-epa-storet-result-StoretResultService")>  _
         Public Function getResults(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getResults", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Sub getResultsAsync(ByVal HydrologicUnitCode As String)
@@ -97,7 +97,7 @@ Namespace StoretResultService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -118,7 +118,7 @@ Namespace StoretResultService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -139,7 +139,7 @@ Namespace StoretResultService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class

@@ -122,7 +122,7 @@ Namespace WatershedSummaryService
             Dim results() As Object = Me.Invoke("getCharacteristicSummary", New Object() {HydrologicUnitCode})
             ' Index 0 holds the single return value. Callers must cast it to the shape they
             ' expect.
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getCharacteristicSummaryAsync(ByVal HydrologicUnitCode As String)
@@ -160,7 +160,7 @@ Namespace WatershedSummaryService
             ' The array order must follow the declared parameters: CharType, then
             ' HydrologicUnitCode.
             Dim results() As Object = Me.Invoke("getCharTypeCharacteristicSummary", New Object() {CharType, HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getCharTypeCharacteristicSummaryAsync(ByVal CharType As String, ByVal HydrologicUnitCode As String)
@@ -184,7 +184,7 @@ Namespace WatershedSummaryService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-watershedsummary-WatershedSummaryService/getOrganizationSummary", RequestNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService", ResponseNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService")>  _
         Public Function getOrganizationSummary(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getOrganizationSummary", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getOrganizationSummaryAsync(ByVal HydrologicUnitCode As String)
@@ -208,7 +208,7 @@ Namespace WatershedSummaryService
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:gov-epa-storet-watershedsummary-WatershedSummaryService/getCharTypeSummary", RequestNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService", ResponseNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService")>  _
         Public Function getCharTypeSummary(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getCharTypeSummary", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getCharTypeSummaryAsync(ByVal HydrologicUnitCode As String)
@@ -235,7 +235,7 @@ Namespace WatershedSummaryService
             ' The order CharType, OrganizationId, HydrologicUnitCode must match the declared
             ' parameter list.
             Dim results() As Object = Me.Invoke("getOrganizationCharTypeCharacteristicSummary", New Object() {CharType, OrganizationId, HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getOrganizationCharTypeCharacteristicSummaryAsync(ByVal CharType As String, ByVal OrganizationId As String, ByVal HydrologicUnitCode As String)
@@ -260,7 +260,7 @@ Namespace WatershedSummaryService
             "Summary", RequestNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService", ResponseNamespace:="urn:gov-epa-storet-watershedsummary-WatershedSummaryService")>  _
         Public Function getOrganizationCharTypeSummary(ByVal HydrologicUnitCode As String) As <System.Xml.Serialization.SoapElementAttribute("return")> Object
             Dim results() As Object = Me.Invoke("getOrganizationCharTypeSummary", New Object() {HydrologicUnitCode})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getOrganizationCharTypeSummaryAsync(ByVal HydrologicUnitCode As String)
@@ -286,7 +286,7 @@ Namespace WatershedSummaryService
             ' An upper bound of -1 makes an empty argument array, since this operation takes no
             ' parameters.
             Dim results() As Object = Me.Invoke("getWebServiceCatalog", New Object(-1) {})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         Public Overloads Sub getWebServiceCatalogAsync()
@@ -360,7 +360,7 @@ Namespace WatershedSummaryService
                 ' failed call therefore never yields a value.
                 Me.RaiseExceptionIfNecessary
                 ' The single return value, untyped as in the blocking call.
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -381,7 +381,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -402,7 +402,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -423,7 +423,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -444,7 +444,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -465,7 +465,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -486,7 +486,7 @@ Namespace WatershedSummaryService
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
